@@ -195,7 +195,7 @@ Partial Class Form1
         '
         'Timer3
         '
-        Me.Timer3.Interval = 500
+        Me.Timer3.Interval = 400
         '
         'Timer2
         '

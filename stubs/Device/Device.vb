@@ -54,8 +54,9 @@ Module Device
     End Sub
 
     Function Answer(ByVal command As String) As String
-        ' Two of the program's timers can write back to back; a read request run onto the end of
-        ' another command is answered as a command of its own.
+        ' A timer's read request can be written right before or after another command; a read
+        ' request run onto either end of another command is answered as a command of its own.
+        If Len(command) > 3 AndAlso command Like "r [irs]*" Then Return Answer(Strings.Left(command, 3)) & Answer(Mid(command, 4))
         If Len(command) > 3 AndAlso command Like "*r [irs]" Then Return Answer(Strings.Left(command, Len(command) - 3)) & Answer(Strings.Right(command, 3))
         Dim part() As String = command.Split(" "c)
         Dim value As Double
