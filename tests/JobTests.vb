@@ -160,12 +160,7 @@ Public Class JobTests
                 form.UpdateFirmwareToolStripMenuItem.PerformClick()
                 Dim update As Form2 = Global.WindowsApplication1.My.MyProject.Forms.Form2
                 Assert.True(update.Visible)
-                Try
-                    update.Button1.PerformClick()
-                Catch e As ComponentModel.Win32Exception
-                    ' Mono has no shell that runs a batch file; the batch is written before.
-                End Try
-                Assert.Contains("-PCOM16 ", File.ReadAllText("update.bat"))
+                Assert.Contains("-PCOM16 ", UpdateBatch(update.Button1))
                 Assert.False(form.MS.IsOpen Or form.Timer2.Enabled)
             End Sub, Device(16))
     End Sub

@@ -18,8 +18,10 @@ Public Module Rig
     Function Device(ByVal n As Integer, Optional ByVal fresh As Boolean = True, Optional ByVal command As String = Nothing) As Process
         If fresh Then File.Delete(Path.Combine(WorkDirectory, "COM" & n & ".eeprom"))
         File.Delete(Path.Combine(WorkDirectory, "COM" & n))
-        Dim info As New ProcessStartInfo("bash", Path.Combine(Stubs, "device") & " " & n) With {.WorkingDirectory = WorkDirectory, .UseShellExecute = False}
-        If command IsNot Nothing Then info = New ProcessStartInfo("socat", "PTY,link=COM" & n & ",raw,echo=0 EXEC:'" & command & "'") With {.WorkingDirectory = WorkDirectory, .UseShellExecute = False}
+        Dim info As New ProcessStartInfo("bash", Path.Combine(Stubs, "device") & " " & n)
+        If command IsNot Nothing Then info = New ProcessStartInfo("socat", "PTY,link=COM" & n & ",raw,echo=0 EXEC:'" & command & "'")
+        info.WorkingDirectory = WorkDirectory
+        info.UseShellExecute = False
         Dim started As Process = Process.Start(info)
         Assert.True(WaitFor(Function() File.Exists(Path.Combine(WorkDirectory, "COM" & n))), "COM" & n & " did not appear")
         If command IsNot Nothing Then Return started
@@ -121,4 +123,14 @@ Public Module Rig
         If button Is Nothing Then form.ReadSettingsToolStripMenuItem.PerformClick() Else button.PerformClick()
         Assert.True(WaitFor(Function() form.TextBox1.Text <> ""), "settings not read")
     End Sub
+
+    ''' <summary>Clicks a button that runs Form1's firmware update and returns the batch it wrote.</summary>
+    Function UpdateBatch(ByVal button As Button) As String
+        Try
+            button.PerformClick()
+        Catch e As ComponentModel.Win32Exception
+            ' Mono has no shell that runs a batch file; the batch is written before.
+        End Try
+        Return File.ReadAllText("update.bat")
+    End Function
 End Module

@@ -1,5 +1,4 @@
 ' The rules and error paths that the jobs rest on, grouped by the part of Form1 that holds them.
-Imports System.IO
 
 Public Class RuleTests
 
@@ -87,12 +86,7 @@ Public Class RuleTests
                 form.CheckBox2.Checked = True
                 For Each typed As String In {"1a", "12"}
                     form.TextBox11.Text = typed
-                    Try
-                        form.Button9.PerformClick()
-                    Catch e As ComponentModel.Win32Exception
-                        ' Mono has no shell that runs a batch file; the batch is written before.
-                    End Try
-                    Assert.Contains(If(typed = "12", "-PCOM12 ", "-PCOM25 "), File.ReadAllText("update.bat"))
+                    Assert.Contains(If(typed = "12", "-PCOM12 ", "-PCOM25 "), UpdateBatch(form.Button9))
                 Next
             End Sub, Device(25))
     End Sub
