@@ -262,7 +262,9 @@ ProbeDone:
         If InStr(1, Text3.Text, "Readings", CompareMethod.Binary) > 0 Then
             adr = InStr(1, Text3.Text, "Readings", CompareMethod.Binary)
             ' Drops "Readings", everything before it, and the two characters after it. With
-            ' "Readings" at position 1, the first 10 characters go.
+            ' "Readings" at position 1, the first 10 characters go. Until those two have arrived,
+            ' parsing waits for the next tick.
+            If Len(Text3.Text) < adr + 9 Then Exit Sub
             Text3.Text = Strings.Right(Text3.Text, Len(Text3.Text) - adr - 9)
             ' Parsing resumes only after Timer2 sends another request and re-enables this timer.
             Timer3.Enabled = False
@@ -307,7 +309,8 @@ ProbeDone:
         If InStr(1, Text3.Text, "Settings", CompareMethod.Binary) > 0 Then
             adr = InStr(1, Text3.Text, "Settings", CompareMethod.Binary)
             Dim fs As String
-            ' Same header skip as for readings, but here tokens are split on spaces only.
+            ' Same header skip and wait as for readings, but here tokens are split on spaces only.
+            If Len(Text3.Text) < adr + 9 Then Exit Sub
             Text3.Text = Strings.Right(Text3.Text, Len(Text3.Text) - adr - 9)
             Timer3.Enabled = False
             adr = InStr(1, Text3.Text, " ", CompareMethod.Binary)
@@ -412,8 +415,12 @@ ProbeDone:
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        ' Scans from the stored adr without resetting it to 1.
+        ' Scans from the stored adr without resetting it to 1. Polling and parsing pause during
+        ' the probe, and polling resumes after it.
+        Timer2.Enabled = False
+        Timer3.Enabled = False
         Scan_ports(False)
+        Timer2.Enabled = True
 
     End Sub
 
@@ -762,9 +769,12 @@ ProbeDone:
     End Sub
 
     Private Sub FindDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindDeviceToolStripMenuItem.Click
-        ' Resets adr so the search starts again at COM1.
+        ' Resets adr so the search starts again at COM1. Polling pauses as for Button3.
         adr = 1
+        Timer2.Enabled = False
+        Timer3.Enabled = False
         Scan_ports(False)
+        Timer2.Enabled = True
 
 
     End Sub

@@ -21,6 +21,28 @@ Public Class JobTests
                 Dim first As String = form.Label1.Text
                 Assert.True(WaitFor(Function() form.Label1.Text <> first), "TEC1 did not move")
             End Sub, Device(4))
+        ' A module whose readings header arrives 0.45 s before the rest, after Timer3's tick.
+        Dim slow As Process = Device(26, command:="socat - PTY\,link=SLOW26\,raw\,echo=0")
+        Assert.True(WaitFor(Function() File.Exists(Path.Combine(WorkDirectory, "SLOW26"))))
+        Dim answering As New Threading.Thread(
+            Sub()
+                Using port As New IO.Ports.SerialPort(Path.Combine(WorkDirectory, "SLOW26"), 115200)
+                    port.Open()
+                    Do Until slow.HasExited
+                        Dim request As String = port.ReadExisting()
+                        If request.Contains("r i") Then port.Write("Match" & vbCrLf)
+                        If request.Contains("r r") Then
+                            port.Write("Readings")
+                            Threading.Thread.Sleep(450)
+                            port.Write(vbCrLf & "21.50 -45.00 24.00 0 0 10 OFF 7 000" & vbCrLf)
+                        End If
+                        Threading.Thread.Sleep(10)
+                    Loop
+                End Using
+            End Sub)
+        answering.Start()
+        Run(Sub(form) Assert.True(WaitFor(Function() form.Label1.Text = "21.50"), form.Label1.Text), slow)
+        answering.Join()
     End Sub
 
     <Fact>
