@@ -83,13 +83,13 @@ Partial Class Form1
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.ApplicationSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AlwaysOnTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AlwaysOnTopToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DeviceFunctionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SearchDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FindDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FindNextDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClosePortToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DeviceFunctionsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeviceFunctionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReadSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OtherSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -647,32 +647,32 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AlwaysOnTopToolStripMenuItem, Me.DeviceFunctionsToolStripMenuItem, Me.DeviceFunctionsToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ApplicationSettingsToolStripMenuItem, Me.SearchDeviceToolStripMenuItem, Me.DeviceFunctionsToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(626, 24)
         Me.MenuStrip1.TabIndex = 56
         Me.MenuStrip1.Text = "MenuStrip1"
         '
+        'ApplicationSettingsToolStripMenuItem
+        '
+        Me.ApplicationSettingsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AlwaysOnTopToolStripMenuItem})
+        Me.ApplicationSettingsToolStripMenuItem.Name = "ApplicationSettingsToolStripMenuItem"
+        Me.ApplicationSettingsToolStripMenuItem.Size = New System.Drawing.Size(124, 20)
+        Me.ApplicationSettingsToolStripMenuItem.Text = "Application settings"
+        '
         'AlwaysOnTopToolStripMenuItem
         '
-        Me.AlwaysOnTopToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AlwaysOnTopToolStripMenuItem1})
         Me.AlwaysOnTopToolStripMenuItem.Name = "AlwaysOnTopToolStripMenuItem"
-        Me.AlwaysOnTopToolStripMenuItem.Size = New System.Drawing.Size(124, 20)
-        Me.AlwaysOnTopToolStripMenuItem.Text = "Application settings"
+        Me.AlwaysOnTopToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.AlwaysOnTopToolStripMenuItem.Text = "Always on top"
         '
-        'AlwaysOnTopToolStripMenuItem1
+        'SearchDeviceToolStripMenuItem
         '
-        Me.AlwaysOnTopToolStripMenuItem1.Name = "AlwaysOnTopToolStripMenuItem1"
-        Me.AlwaysOnTopToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.AlwaysOnTopToolStripMenuItem1.Text = "Always on top"
-        '
-        'DeviceFunctionsToolStripMenuItem
-        '
-        Me.DeviceFunctionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindDeviceToolStripMenuItem, Me.FindNextDeviceToolStripMenuItem, Me.ClosePortToolStripMenuItem})
-        Me.DeviceFunctionsToolStripMenuItem.Name = "DeviceFunctionsToolStripMenuItem"
-        Me.DeviceFunctionsToolStripMenuItem.Size = New System.Drawing.Size(92, 20)
-        Me.DeviceFunctionsToolStripMenuItem.Text = "Search Device"
+        Me.SearchDeviceToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindDeviceToolStripMenuItem, Me.FindNextDeviceToolStripMenuItem, Me.ClosePortToolStripMenuItem})
+        Me.SearchDeviceToolStripMenuItem.Name = "SearchDeviceToolStripMenuItem"
+        Me.SearchDeviceToolStripMenuItem.Size = New System.Drawing.Size(92, 20)
+        Me.SearchDeviceToolStripMenuItem.Text = "Search Device"
         '
         'FindDeviceToolStripMenuItem
         '
@@ -692,12 +692,12 @@ Partial Class Form1
         Me.ClosePortToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.ClosePortToolStripMenuItem.Text = "Close port"
         '
-        'DeviceFunctionsToolStripMenuItem1
+        'DeviceFunctionsToolStripMenuItem
         '
-        Me.DeviceFunctionsToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveSettingsToolStripMenuItem, Me.ReadSettingsToolStripMenuItem, Me.OtherSettingsToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.UpdateFirmwareToolStripMenuItem})
-        Me.DeviceFunctionsToolStripMenuItem1.Name = "DeviceFunctionsToolStripMenuItem1"
-        Me.DeviceFunctionsToolStripMenuItem1.Size = New System.Drawing.Size(107, 20)
-        Me.DeviceFunctionsToolStripMenuItem1.Text = "Device functions"
+        Me.DeviceFunctionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveSettingsToolStripMenuItem, Me.ReadSettingsToolStripMenuItem, Me.OtherSettingsToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.UpdateFirmwareToolStripMenuItem})
+        Me.DeviceFunctionsToolStripMenuItem.Name = "DeviceFunctionsToolStripMenuItem"
+        Me.DeviceFunctionsToolStripMenuItem.Size = New System.Drawing.Size(107, 20)
+        Me.DeviceFunctionsToolStripMenuItem.Text = "Device functions"
         '
         'SaveSettingsToolStripMenuItem
         '
@@ -911,7 +911,7 @@ Partial Class Form1
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = My.Resources.Resources.laser_sing
+        Me.PictureBox1.Image = My.Resources.Resources.laser_sign
         Me.PictureBox1.Location = New System.Drawing.Point(424, 144)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(83, 76)
@@ -1041,12 +1041,12 @@ Partial Class Form1
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ApplicationSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AlwaysOnTopToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeviceFunctionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchDeviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FindDeviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FindNextDeviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeviceFunctionsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeviceFunctionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReadSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClosePortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox

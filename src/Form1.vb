@@ -179,14 +179,14 @@ ProbeDone:
 
         ' The raw-command box's tooltip shows the command list kept in TextBox8.
         ToolTip1.SetToolTip(TextBox5, TextBox8.Text)
-        If AlwaysOnTopToolStripMenuItem1.Checked Then TopMost = True Else TopMost = False
+        If AlwaysOnTopToolStripMenuItem.Checked Then TopMost = True Else TopMost = False
 
         ' Searching starts at COM1 as soon as the form loads, because adr was just set to 1.
         Scan_ports(False)
 
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
+    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
 
     End Sub
 
@@ -721,19 +721,19 @@ ProbeDone:
 
     End Sub
 
-    Private Sub AlwaysOnTopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTopToolStripMenuItem.Click
+    Private Sub ApplicationSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplicationSettingsToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub AlwaysOnTopToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTopToolStripMenuItem1.Click
+    Private Sub AlwaysOnTopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTopToolStripMenuItem.Click
 
         ' Toggles the check mark and TopMost together by hand, keeping them in step.
-        If AlwaysOnTopToolStripMenuItem1.Checked Then
+        If AlwaysOnTopToolStripMenuItem.Checked Then
             TopMost = False
-            AlwaysOnTopToolStripMenuItem1.Checked = False
+            AlwaysOnTopToolStripMenuItem.Checked = False
         Else
             TopMost = True
-            AlwaysOnTopToolStripMenuItem1.Checked = True
+            AlwaysOnTopToolStripMenuItem.Checked = True
         End If
 
     End Sub

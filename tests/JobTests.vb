@@ -153,10 +153,10 @@ Public Class JobTests
     <Fact>
     Public Sub KeepsTheWindowOnTop()
         Run(Sub(form)
-                form.AlwaysOnTopToolStripMenuItem1.PerformClick()
-                Assert.True(form.TopMost And form.AlwaysOnTopToolStripMenuItem1.Checked)
-                form.AlwaysOnTopToolStripMenuItem1.PerformClick()
-                Assert.False(form.TopMost Or form.AlwaysOnTopToolStripMenuItem1.Checked)
+                form.AlwaysOnTopToolStripMenuItem.PerformClick()
+                Assert.True(form.TopMost And form.AlwaysOnTopToolStripMenuItem.Checked)
+                form.AlwaysOnTopToolStripMenuItem.PerformClick()
+                Assert.False(form.TopMost Or form.AlwaysOnTopToolStripMenuItem.Checked)
             End Sub, Device(14))
     End Sub
 

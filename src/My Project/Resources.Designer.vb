@@ -15,9 +15,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property laser_sing() As Global.System.Drawing.Bitmap
+        Friend ReadOnly Property laser_sign() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("laser_sing"), Global.System.Drawing.Bitmap)
+                Return CType(ResourceManager.GetObject("laser_sign"), Global.System.Drawing.Bitmap)
             End Get
         End Property
 
