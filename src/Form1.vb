@@ -346,13 +346,13 @@ ProbeDone:
 
 
     ''' <summary>
-    ''' On key code 13 (Enter), sends txts(Index) as set command Index+1, multiplying entries 0 and
+    ''' On Enter, sends txts(Index) as set command Index+1, multiplying entries 0 and
     ''' 1 by 100 first. For example, index 1 holding 25.5 sends "c 2 2550". It then queues a
     ''' settings read.
     ''' </summary>
     Private Sub txts_KeyUp(ByVal Index As Integer, ByVal KeyCode As Integer, ByVal Shift As Integer)
 
-        If KeyCode = 13 Then
+        If KeyCode = Keys.Return Then
             If IsNumeric(txts(Index)) Then
                 If Index < 2 Then SerialPrint("c " + CStr(Index + 1) + " " + CStr(CDbl(txts(Index)) * 100)) Else SerialPrint("c " + CStr(Index + 1) + " " + txts(Index))
             End If
@@ -650,7 +650,7 @@ ProbeDone:
         Timer2.Enabled = False
         MS.Close()
         myP = New Process
-        myP.StartInfo.FileName = "update.bat"
+        myP.StartInfo.FileName = sFile
 
         myP.Start()
 
