@@ -769,12 +769,9 @@ ProbeDone:
     End Sub
 
     Private Sub FindDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindDeviceToolStripMenuItem.Click
-        ' Resets adr so the search starts again at COM1. Polling pauses as for Button3.
+        ' Resets adr so the search starts again at COM1, then scans as Button3 does.
         adr = 1
-        Timer2.Enabled = False
-        Timer3.Enabled = False
-        Scan_ports(False)
-        Timer2.Enabled = True
+        Button3_Click(sender, e)
 
 
     End Sub
